@@ -145,11 +145,11 @@ Public Class Form1
                         RichTextBox1.Rtf = System.IO.File.ReadAllText(OpenFileDialog1.FileName) 'If is not a normal text file, open it to the rich text property to keep the format.
                     End If
                     Dim info = New IO.FileInfo(OpenFileDialog1.FileName)
+                    RichTextBox2.Text = info.Name
                     Me.Text = "ZalneTix - " & info.Name
                     savepath = OpenFileDialog1.FileName
                     savename = info.Name
                     saved = "yes"
-                    RichTextBox2.Text = info.Name
                     RichTextBox1.Text = System.IO.File.ReadAllText(OpenFileDialog1.FileName)
                 End If
             Catch Ex As Exception
@@ -386,6 +386,8 @@ Public Class Form1
         ' next search starts again at 0. With default options, Find is case-insensitive and also
         ' matches inside words.
         foundIndex = RichTextBox1.Find(TextBox5.Text, foundIndex + 1, -1, selectedFinds)
+        ' Mono's Find returns the match without selecting it.
+        If foundIndex <> -1 Then RichTextBox1.Select(foundIndex, TextBox5.Text.Length)
         ' Focus makes the selection of the match visible.
         RichTextBox1.Focus()
         If foundIndex = -1 Then

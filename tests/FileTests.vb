@@ -25,9 +25,7 @@ Public Class FileTests
                       "NEW", "OPEN", "SAVE", "SAVE AS", "PRINT NOW"}, texts)
         Assert.True(seen.IsDisposed)
     End Sub
-End Class
 
-Partial Public Class FileTests
     Const Untitled = "Please write a title for your document."
 
     <Fact>

@@ -149,8 +149,8 @@ Public Class Form1
                     Me.Text = "ZalneTix - " & info.Name
                     savepath = OpenFileDialog1.FileName
                     savename = info.Name
-                    saved = "yes"
                     RichTextBox1.Text = System.IO.File.ReadAllText(OpenFileDialog1.FileName)
+                    saved = "yes"
                 End If
             Catch Ex As Exception
                 ' The message is deferred to the timer's Tick, which runs on the UI thread only
@@ -229,6 +229,7 @@ Public Class Form1
 
                     End If
                     savepath = SaveFileDialog1.FileName
+                    saved = "Yes"
                 End If
             End If
         Else
@@ -239,6 +240,7 @@ Public Class Form1
                 Dim info4 As New FileInfo(savepath)
                 Try
                     IO.File.WriteAllText(savepath, RichTextBox1.Text)
+                    saved = "Yes"
                 Catch e2 As Exception
                     MsgBox("There is an save error: " & e2.Message)
                 End Try
@@ -258,7 +260,6 @@ Public Class Form1
                 End If
             End If
         End If
-        saved = "Yes"
     End Sub
 
     Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles RichTextBox2.TextChanged
@@ -368,6 +369,7 @@ Public Class Form1
             RichTextBox1.Text = "Write the text here."
         End If
         savedpb.Visible = False
+        saved = ""
         Dim lines As String = RichTextBox1.Lines.Count
         ' Splits on single spaces only. "one two" counts 2 and "one  two" counts 3, while line
         ' breaks do not separate words.
@@ -382,10 +384,10 @@ Public Class Form1
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
-        ' The search runs from one past the last match to the end (-1). A miss returns -1, so the
-        ' next search starts again at 0. With default options, Find is case-insensitive and also
-        ' matches inside words.
-        foundIndex = RichTextBox1.Find(TextBox5.Text, foundIndex + 1, -1, selectedFinds)
+        ' The search runs from one past the last match, or from the end of a text that has since
+        ' been shortened, to the end (-1). A miss returns -1, so the next search starts again at 0.
+        ' With default options, Find is case-insensitive and also matches inside words.
+        foundIndex = RichTextBox1.Find(TextBox5.Text, Math.Min(foundIndex + 1, RichTextBox1.TextLength), -1, selectedFinds)
         ' Mono's Find returns the match without selecting it.
         If foundIndex <> -1 Then RichTextBox1.Select(foundIndex, TextBox5.Text.Length)
         ' Focus makes the selection of the match visible.

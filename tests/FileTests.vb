@@ -68,6 +68,9 @@ Public Class FileTests
         IO.File.WriteAllText(saved, "kept")
         Using form = NewForm(saved)
             Answering(AddressOf form.Button20.PerformClick)
+            form.RichTextBox1.Text = "edited"
+            Assert.Single(Answering(AddressOf form.Button18.PerformClick, Press("No")))
+            Answering(AddressOf form.Button20.PerformClick)
             Assert.Empty(Answering(AddressOf form.Button18.PerformClick))
             Assert.Equal({"Write the title here.", "Write the text here.", "ZalneTix"}, {form.RichTextBox2.Text, form.RichTextBox1.Text, form.Text})
         End Using
@@ -104,6 +107,8 @@ Public Class FileTests
         Using form = NewForm()
             form.RichTextBox1.Text = "body text"
             Assert.Equal({Untitled}, Answering(AddressOf form.Button20.PerformClick))
+            ' A save that wrote nothing leaves the document unsaved, so NEW still asks.
+            Assert.Single(Answering(AddressOf form.Button18.PerformClick, Press("No")))
             form.RichTextBox2.Text = "report.txt"
             Assert.Equal({"Save As"}, Answering(AddressOf form.Button20.PerformClick, Choose(folder, "Save")))
             Dim written = IO.Path.Combine(folder, "report.txt")

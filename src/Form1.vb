@@ -14,12 +14,12 @@ Public Class Form1
     ''' Empty or Nothing means there is no file yet, so Save goes through the dialog.
     ''' </summary>
     Dim savepath As String
-    Dim EX1 As String
+    Dim openError As String
     ''' <summary>
     ''' Follows the title box and is offered as the file name in the save dialog.
     ''' </summary>
     Dim savename As String
-    Dim t As String = "Write the title here."
+    Dim titlePlaceholder As String = "Write the title here."
     Public Sub New()
         InitializeComponent()
         saved = ""
@@ -70,7 +70,7 @@ Public Class Form1
     Private Sub Button36_Click(sender As Object, e As EventArgs) Handles Button36.Click
         Try
             If savepath = "" Then
-                Dim Binfolder As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
+                Dim appDataFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
                 RichTextBox3.Text = ""
                 ' An empty selection at the end makes SelectedRtf append, so the copy reads title,
                 ' body, footer in that order.
@@ -82,14 +82,14 @@ Public Class Form1
                 RichTextBox3.SelectedRtf = RichTextBox4.Rtf
                 ' A fixed name in the roaming AppData folder, so every print overwrites the
                 ' previous copy.
-                IO.File.WriteAllText(Binfolder & "/PRINTFILE.rtf", RichTextBox3.Rtf)
-                StartPrint(Binfolder & "/PRINTFILE.rtf")
+                IO.File.WriteAllText(appDataFolder & "/PRINTFILE.rtf", RichTextBox3.Rtf)
+                StartPrint(appDataFolder & "/PRINTFILE.rtf")
             Else
                 ' A saved path containing a space is printed through the composed copy, like an
                 ' unsaved document. A path without spaces is handed to write.exe as it is, so only
                 ' the file's own contents print, with no title or footer.
                 If savepath.Contains(" ") Then
-                    Dim Binfolder As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
+                    Dim appDataFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
                     RichTextBox3.Text = ""
                     RichTextBox3.Select(RichTextBox3.TextLength, 0)
                     RichTextBox3.SelectedRtf = RichTextBox2.Rtf
@@ -97,15 +97,15 @@ Public Class Form1
                     RichTextBox3.SelectedRtf = RichTextBox1.Rtf
                     RichTextBox3.Select(RichTextBox3.TextLength, 0)
                     RichTextBox3.SelectedRtf = RichTextBox4.Rtf
-                    System.IO.File.WriteAllText(Binfolder & "/PRINTFILE.rtf", RichTextBox3.Rtf)
-                    StartPrint(Binfolder & "/PRINTFILE.rtf")
+                    System.IO.File.WriteAllText(appDataFolder & "/PRINTFILE.rtf", RichTextBox3.Rtf)
+                    StartPrint(appDataFolder & "/PRINTFILE.rtf")
                 Else
                     StartPrint(savepath)
                 End If
             End If
         Catch ex As Exception
             ' Any failure above falls back to printing the composed copy.
-            Dim Binfolder As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
+            Dim appDataFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
             RichTextBox3.Text = ""
             RichTextBox3.Select(RichTextBox3.TextLength, 0)
             RichTextBox3.SelectedRtf = RichTextBox2.Rtf
@@ -113,8 +113,8 @@ Public Class Form1
             RichTextBox3.SelectedRtf = RichTextBox1.Rtf
             RichTextBox3.Select(RichTextBox3.TextLength, 0)
             RichTextBox3.SelectedRtf = RichTextBox4.Rtf
-            IO.File.WriteAllText(Binfolder & "/PRINTFILE.rtf", RichTextBox3.Rtf)
-            StartPrint(Binfolder & "/PRINTFILE.rtf")
+            IO.File.WriteAllText(appDataFolder & "/PRINTFILE.rtf", RichTextBox3.Rtf)
+            StartPrint(appDataFolder & "/PRINTFILE.rtf")
         End Try
     End Sub
 
@@ -154,9 +154,9 @@ Public Class Form1
                 End If
             Catch Ex As Exception
                 ' The message is deferred to the timer's Tick, which runs on the UI thread only
-                ' after this handler returns, so EX1 is already set by then.
+                ' after this handler returns, so openError is already set by then.
                 Timer5.Start()
-                EX1 = Ex.ToString
+                openError = Ex.ToString
             Finally
                 ' Check this again, since we need to make sure we didn't throw an exception on open.
                 If (Not (fileStream Is Nothing)) Then
@@ -170,7 +170,7 @@ Public Class Form1
         ' Stopped before the message box, because a Windows Forms timer keeps ticking during the
         ' modal box and would open more boxes.
         Timer5.Stop()
-        MsgBox("There was an error when ZalneTix tried to open the file. Please check that the file is not blank, damaged or corrupted. The error text: " & EX1)
+        MsgBox("There was an error when ZalneTix tried to open the file. Please check that the file is not blank, damaged or corrupted. The error text: " & openError)
     End Sub
 
     Private Sub Button1_MouseHover(sender As Object, e As EventArgs) Handles Button1.MouseHover
@@ -203,7 +203,7 @@ Public Class Form1
             SaveFileDialog1.Filter = "Plain Text Files (*.txt)|*.txt"
             SaveFileDialog1.FilterIndex = 3
             SaveFileDialog1.RestoreDirectory = True
-            If savename = "Write the title here." Or savename = "" Or savename = Nothing Then
+            If savename = titlePlaceholder Or savename = "" Or savename = Nothing Then
                 MsgBox("Please write a title for your document.")
             Else
                 SaveFileDialog1.FileName = savename
@@ -234,7 +234,7 @@ Public Class Form1
             End If
         Else
             ' On this path only the placeholder title is rejected, not an empty one.
-            If savename = "Write the title here." Then
+            If savename = titlePlaceholder Then
                 MsgBox("Please write a title for your document.")
             Else
                 Dim info4 As New FileInfo(savepath)
@@ -262,7 +262,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles RichTextBox2.TextChanged
+    Private Sub RichTextBox2_TextChanged(sender As Object, e As EventArgs) Handles RichTextBox2.TextChanged
 
         ' Any title edit marks the document unsaved and drops the path, so the next Save asks for
         ' a location again.
@@ -273,7 +273,7 @@ Public Class Form1
         ' Setting the placeholder re-fires this handler once; the text is then non-empty, so it
         ' stops.
         If RichTextBox2.Text = "" Then
-            RichTextBox2.Text = "Write the title here."
+            RichTextBox2.Text = titlePlaceholder
         End If
 
         savedpb.Visible = False
@@ -288,7 +288,7 @@ Public Class Form1
         SaveFileDialog1.FilterIndex = 3
         SaveFileDialog1.RestoreDirectory = True
 
-        If savename = "Write the title here." Or savename = "" Or savename = Nothing Then
+        If savename = titlePlaceholder Or savename = "" Or savename = Nothing Then
             MsgBox("Please write a title for your document.")
         Else
             SaveFileDialog1.FileName = savename
@@ -428,20 +428,20 @@ Public Class Form1
     End Sub
 
     Private Sub Button28_Click(sender As Object, e As EventArgs) Handles Button28.Click
-        Dim sda As String = TextBox5.Text
-        Dim sdb As String = TextBox9.Text
+        Dim findText As String = TextBox5.Text
+        Dim replaceText As String = TextBox9.Text
         ' The document and both terms are trimmed. Assigning Text back drops leading and trailing
         ' whitespace and all formatting.
-        Dim sde As String = RichTextBox1.Text.Trim
-        sda = sda.Trim
-        sdb = sdb.Trim
+        Dim documentText As String = RichTextBox1.Text.Trim
+        findText = findText.Trim
+        replaceText = replaceText.Trim
         ' Only the first occurrence is replaced, and the match is case-sensitive. An empty search
         ' term matches at 0, so the replacement is inserted at the start.
-        Dim index = sde.IndexOf(sda)
+        Dim index = documentText.IndexOf(findText)
         If index = -1 Then
             MessageBox.Show("This document don't contains the text you typed, or Selteto Word finished the searching.", "Selteto Word Find Text Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
-            RichTextBox1.Text = sde.Remove(index, sda.Length).Insert(index, sdb)
+            RichTextBox1.Text = documentText.Remove(index, findText.Length).Insert(index, replaceText)
         End If
     End Sub
 

@@ -138,13 +138,12 @@ Public Class Form1
                 ' and the Finally closes the stream.
                 fileStream = OpenFileDialog1.OpenFile()
                 If Not (fileStream Is Nothing) Then
-                    Dim info2 = New IO.FileInfo(OpenFileDialog1.FileName) 'Dim to get the file extension
-                    If info2.Extension = ".txt" Then 'Checks the extension of the file, see the code below for more information.
+                    Dim info = New IO.FileInfo(OpenFileDialog1.FileName) 'Dim to get the file extension and name
+                    If info.Extension = ".txt" Then 'Checks the extension of the file, see the code below for more information.
                         RichTextBox1.Text = System.IO.File.ReadAllText(OpenFileDialog1.FileName) 'If is a normal text file, open it to text property.
                     Else
                         RichTextBox1.Rtf = System.IO.File.ReadAllText(OpenFileDialog1.FileName) 'If is not a normal text file, open it to the rich text property to keep the format.
                     End If
-                    Dim info = New IO.FileInfo(OpenFileDialog1.FileName)
                     RichTextBox2.Text = info.Name
                     Me.Text = "ZalneTix - " & info.Name
                     savepath = OpenFileDialog1.FileName
@@ -194,11 +193,6 @@ Public Class Form1
     End Sub
 
     Private Sub Button20_Click(sender As Object, e As EventArgs) Handles Button20.Click
-        If savepath = "" Then
-        Else
-            Dim info = New IO.FileInfo(savepath)
-        End If
-
         If savepath Is "" Or (savepath Is Nothing) Then
             SaveFileDialog1.Filter = "Plain Text Files (*.txt)|*.txt"
             SaveFileDialog1.FilterIndex = 3
@@ -237,7 +231,7 @@ Public Class Form1
             If savename = titlePlaceholder Then
                 MsgBox("Please write a title for your document.")
             Else
-                Dim info4 As New FileInfo(savepath)
+                Dim info As New FileInfo(savepath)
                 Try
                     IO.File.WriteAllText(savepath, RichTextBox1.Text)
                     saved = "Yes"
@@ -246,13 +240,12 @@ Public Class Form1
                 End Try
 
                 ' FileInfo.Name strips any folder part that was typed into the title.
-                Dim info2 As New FileInfo(savename)
-                Me.Text = "Selteto Words - " & info2.Name
-                savename = info2.Name
-                Dim info3 As New FileInfo(savepath)
-                ' info4 was created before the write, but FileInfo reads the file's attributes on
+                Dim titleInfo As New FileInfo(savename)
+                Me.Text = "Selteto Words - " & titleInfo.Name
+                savename = titleInfo.Name
+                ' info was created before the write, but FileInfo reads the file's attributes on
                 ' first access, so Length reflects the new contents.
-                Dim totalSize As Integer = (info4.Length / 1024)
+                Dim totalSize As Integer = (info.Length / 1024)
                 If totalSize = 0 Then
                     savedpb.Visible = True
                 Else
@@ -341,24 +334,20 @@ Public Class Form1
     Private Sub RichTextBox1_MouseHover(sender As Object, e As EventArgs) Handles RichTextBox1.MouseHover
         Dim lines As String = RichTextBox1.Lines.Count
         Dim words As String() = RichTextBox1.Text.Split(New Char() {" "c})
-        Dim v As Integer
-        v = words.Length
         If RichTextBox1.TextLength = 0 Then
             status.Text = "Text Length: " & RichTextBox1.TextLength.ToString & " Letters, Number of lines: " & lines & ", Number of words: 0"
         Else
-            status.Text = "Text Length: " & RichTextBox1.TextLength.ToString & " Letters, Number of lines: " & lines & ", Number of words: " & v.ToString
+            status.Text = "Text Length: " & RichTextBox1.TextLength.ToString & " Letters, Number of lines: " & lines & ", Number of words: " & words.Length.ToString
         End If
     End Sub
 
     Private Sub RichTextBox2_MouseHover(sender As Object, e As EventArgs) Handles RichTextBox2.MouseHover
         Dim lines As String = RichTextBox1.Lines.Count
         Dim words As String() = RichTextBox1.Text.Split(New Char() {" "c})
-        Dim v As Integer
-        v = words.Length
         If RichTextBox1.TextLength = 0 Then
             status.Text = "Text Length: " & RichTextBox1.TextLength.ToString & " Letters, Number of lines: " & lines & ", Number of words: 0"
         Else
-            status.Text = "Text Length: " & RichTextBox1.TextLength.ToString & " Letters, Number of lines: " & lines & ", Number of words: " & v.ToString
+            status.Text = "Text Length: " & RichTextBox1.TextLength.ToString & " Letters, Number of lines: " & lines & ", Number of words: " & words.Length.ToString
         End If
     End Sub
 
@@ -374,12 +363,10 @@ Public Class Form1
         ' Splits on single spaces only. "one two" counts 2 and "one  two" counts 3, while line
         ' breaks do not separate words.
         Dim words As String() = RichTextBox1.Text.Split(New Char() {" "c})
-        Dim v As Integer
-        v = words.Length
         If RichTextBox1.TextLength = 0 Then
             status.Text = "Text Length: " & RichTextBox1.TextLength.ToString & " Letters, Number of lines: " & lines & ", Number of words: 0"
         Else
-            status.Text = "Text Length: " & RichTextBox1.TextLength.ToString & " Letters, Number of lines: " & lines & ", Number of words: " & v.ToString
+            status.Text = "Text Length: " & RichTextBox1.TextLength.ToString & " Letters, Number of lines: " & lines & ", Number of words: " & words.Length.ToString
         End If
     End Sub
 

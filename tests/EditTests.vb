@@ -1,5 +1,5 @@
 ''' <summary>
-''' The jobs that work on the text in the window: find, replace, the status line and the clipboard.
+''' Tests that work on the text in the window: find, replace, the status line and the clipboard.
 ''' </summary>
 Public Class EditTests
     Const NotFound = "This document don't contains the text you typed, or Selteto Word finished the searching."

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The jobs that start the editor and move a document between the window and its file.
+''' Tests that start the editor and move a document between the window and its file.
 ''' </summary>
 Public Class FileTests
     <Fact>

@@ -4,7 +4,7 @@ Option Explicit On
 
 Namespace My
 
-    'The start: My.Application makes Form1 the main form and saves My.Settings on the way out.
+    'My.Application makes Form1 the main form and saves My.Settings on the way out.
     Partial Friend Class MyApplication
 
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()>  _
